@@ -598,10 +598,11 @@ Public Class Table
         InitializeCards()
         StatusArea.Clear()
 
-        ' Hides every card and returns it to TheDeck so the next deal can draw all 48.
+        ' Hides every card and returns it to TheDeck, unplayed, so the next deal can draw all 48.
         For I As Short = 1 To 48
             TheCards(I).Visible = False
             Cards(I).Position = CardWhere.TheDeck
+            Cards(I).CardPlayed = False
         Next
 
         ' These are the flags polled by the DoEvents waits in DealTheCards. Clearing them stops a
