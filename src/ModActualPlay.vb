@@ -152,7 +152,7 @@ Module ModActualPlay
 
         ' With trumps, Value decides within a suit, and a trump played on a non-trump highest card
         ' takes the trick.
-        If Trumps <= Suits.NoSuit Then
+        If Trumps > Suits.NoSuit Then
             If PlayingWhatPosition = 1 Then
                 StartCard = WhatCard
                 StartSuit = Cards(WhatCard).TheSuit
@@ -882,13 +882,14 @@ Module ModActualPlay
                                 Exit Sub
                             End If
                         End If
+                    End If
 
-                        FourthCard = GetLowestCardHandSuit(Who, StartSuit)
-                        If FourthCard > 0 Then
-                            FourthSuit = Cards(FourthCard).TheSuit
-                            PlayTheCard(Who, FourthCard, 4)
-                            Exit Sub
-                        End If
+                    ' Otherwise follow suit with the lowest card of the lead suit.
+                    FourthCard = GetLowestCardHandSuit(Who, StartSuit)
+                    If FourthCard > 0 Then
+                        FourthSuit = Cards(FourthCard).TheSuit
+                        PlayTheCard(Who, FourthCard, 4)
+                        Exit Sub
                     End If
                 End If
 

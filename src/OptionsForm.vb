@@ -14,7 +14,7 @@ Public Class OptionsForm
         'we need to show the target score on the table...
         Table.LblTargetScoreII.Text = CStr(My.Settings.TargetScore)
         'Now the target score...
-        If Not IsNumeric(TargetScoreTxt.Text) OrElse TargetScoreTxt.Text < 10 Or TargetScoreTxt.Text > 100 Then
+        If Not IsNumeric(TargetScoreTxt.Text) OrElse TargetScoreTxt.Text < 10 OrElse TargetScoreTxt.Text > 100 Then
             ' A rejected score leaves here with the names already saved and shown on the table,
             ' and the form stays open so the score can be corrected.
             MsgBox(My.Settings.PlayersName + " " + "your target score must be a number between 10 and 100")
