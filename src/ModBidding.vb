@@ -73,6 +73,9 @@ Module ModBidding
                 BestSuit = Suit
             End If
         Next
+        ' Bidding takes place before trumps are set.
+        Trumps = Suits.NoSuit
+        InitializeCards()
 
         PlayerBids(Who) = 0
         If BestCount > PlayerBids.Max() Then
@@ -83,7 +86,7 @@ Module ModBidding
 
     ''' <summary>
     ''' With a trump suit: the cards that would be trumps, bowers included, and the aces of the
-    ''' other suits. With No Trumps: the aces and kings.
+    ''' other suits. With No Trumps: the aces and kings. Leaves the cards set up for TrumpSuit.
     ''' </summary>
     Private Function TricksInHand(ByVal Who As Players, ByVal TrumpSuit As Suits) As Short
         Dim Count As Short = 0
@@ -99,8 +102,6 @@ Module ModBidding
                 End If
             End If
         Next
-        Trumps = Suits.NoSuit
-        InitializeCards()
 
         Return Count
     End Function
