@@ -96,11 +96,6 @@ Public Class DealAndBidTests
         Give(CardWhere.HandS, CardOf(Ranks.Jack, Suits.Hearts), CardOf(Ranks.Jack, Suits.Diamonds))
         Give(CardWhere.HandN, CardOf(Ranks.Nine, Suits.Diamonds), CardOf(Ranks.King, Suits.Diamonds))
         SortHand(Players.South)
-        For I As Integer = 0 To 4
-            PlayerBids(I) = 0
-        Next
-        TeambidP = 0
-        TeamBidW = 0
     End Sub
 
     <Fact>
@@ -141,9 +136,6 @@ Public Class DealAndBidTests
         OnUiThread(
             Sub()
                 DealRoundTheTable()
-                For I As Integer = 0 To 4
-                    PlayerBids(I) = 0
-                Next
                 Dim Table As Table = Game.Table
                 ' West bids 6 Diamonds before South; then South tries each of these.
                 Dim Choices() As Action = {

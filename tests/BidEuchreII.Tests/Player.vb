@@ -160,10 +160,15 @@ Module Player
     End Sub
 
     ''' <summary>
-    ''' Card I goes to seat (I - 1) Mod 4 + 1, so each seat holds three of every suit.
+    ''' Card I goes to seat (I - 1) Mod 4 + 1, so each seat holds three of every suit; as after a
+    ''' deal, there are no bids and no trumps yet.
     ''' </summary>
     Public Sub DealRoundTheTable()
         ClearHands()
+        Array.Clear(PlayerBids, 0, PlayerBids.Length)
+        TeambidP = 0
+        TeamBidW = 0
+        Trumps = Suits.NoSuit
         For I As Short = 1 To 48
             Cards(I).Position = CType((I - 1) Mod 4 + 1, CardWhere)
         Next
