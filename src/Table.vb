@@ -23,9 +23,7 @@ Public Class Table
         'If game not fully played quit
         Select Case (MessageBox.Show((My.Settings.PlayersName + " are you sure you want to leave the game?"), "Bid Euchre", MessageBoxButtons.YesNo, MessageBoxIcon.Question))
             Case Windows.Forms.DialogResult.Yes
-                ' End follows Application.Exit and stops the process at once, without returning to
-                ' the message loop.
-                Application.Exit()
+                ' End stops the process at once, without returning to the message loop.
                 End
 
             Case Windows.Forms.DialogResult.No
