@@ -11,8 +11,6 @@ Public Class OptionsForm
         Table.LblName.Text = CStr(My.Settings.PartnerName)
         Table.lblWname.Text = CStr(My.Settings.WestName)
         Table.LblSname.Text = CStr(My.Settings.PlayersName)
-        'we need to show the target score on the table...
-        Table.LblTargetScoreII.Text = CStr(My.Settings.TargetScore)
         'Now the target score...
         If Not IsNumeric(TargetScoreTxt.Text) OrElse TargetScoreTxt.Text < 10 OrElse TargetScoreTxt.Text > 100 Then
             ' A rejected score leaves here with the names already saved and shown on the table,
@@ -25,6 +23,8 @@ Public Class OptionsForm
         My.Settings.TargetScore = CByte(TargetScoreTxt.Text)
         My.Settings.Save()
         Table.LblTargetScore.Text = "Target: " + CStr(My.Settings.TargetScore)
+        'we need to show the target score on the table...
+        Table.LblTargetScoreII.Text = CStr(My.Settings.TargetScore)
         'Sound and Animation... 
         If RBSoundON.Checked = True Then
             My.Settings.SoundOn = True

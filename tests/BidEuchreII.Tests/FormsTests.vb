@@ -67,6 +67,7 @@ Public Class FormsTests
                 Assert.True(Settings.AnimOn)
                 Assert.Equal({"Ann", "Bob", "Cy", "Di"}, {Game.Table.LblSname.Text, Game.Table.LblName.Text, Game.Table.lblWname.Text, Game.Table.LblEName.Text})
                 Assert.Equal("Target: 50", Game.Table.LblTargetScore.Text)
+                Assert.Equal("50", Game.Table.LblTargetScoreII.Text)
                 Assert.True(Game.EBTable.Visible)
             End Sub)
     End Sub
@@ -87,9 +88,11 @@ Public Class FormsTests
 
                 For Each Target As String In {"5", "101", "abc"}
                     Dim Refused As Boolean
+                    Dim Shown As String = Game.Table.LblTargetScoreII.Text
                     ChangeOptions(Sub(Options) Options.TargetScoreTxt.Text = Target, "Save", Refused)
                     Assert.True(Refused, Target)
                     Assert.Equal(100, Settings.TargetScore)
+                    Assert.Equal(Shown, Game.Table.LblTargetScoreII.Text)
                 Next
             End Sub)
     End Sub
