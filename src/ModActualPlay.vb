@@ -770,8 +770,8 @@ Module ModActualPlay
                 End If
                 For C As Short = 1 To 48
                     If Cards(C).Position = Who Then
-                        StartCard = C
-                        StartSuit = Cards(C).TheSuit
+                        ThirdCard = C
+                        ThirdSuit = Cards(C).TheSuit
                         PlayTheCard(Who, ThirdCard, 3)
                         Exit Sub
                     End If
@@ -903,8 +903,8 @@ Module ModActualPlay
             End If
             For C As Short = 1 To 48
                 If Cards(C).Position = Who Then
-                    StartCard = C
-                    StartSuit = Cards(C).TheSuit
+                    FourthCard = C
+                    FourthSuit = Cards(C).TheSuit
                     PlayTheCard(Who, FourthCard, 4)
                     Exit Sub
                 End If
@@ -1070,8 +1070,8 @@ Module ModActualPlay
             End If
             For C As Short = 1 To 48
                 If Cards(C).Position = Who Then
-                    StartCard = C
-                    StartSuit = Cards(C).TheSuit
+                    FourthCard = C
+                    FourthSuit = Cards(C).TheSuit
                     PlayTheCard(Who, FourthCard, 4)
                     Exit Sub
                 End If
