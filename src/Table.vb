@@ -950,6 +950,8 @@ Public Class Table
 
     End Sub
     Public Sub DealTheCards()
+        ' New Game waits until the hand is over, so no second deal starts inside this one.
+        NewGameToolStripMenuItem.Enabled = False
 
         SortDeck()
 
@@ -1206,6 +1208,7 @@ Public Class Table
 
         ' Scores the hand after the 12 tricks. GetHandPoints starts the next hand by calling
         ' DealTheCards, so each new hand runs nested inside the previous hand's call.
+        NewGameToolStripMenuItem.Enabled = True
         GetHandPoints()
 
     End Sub

@@ -9,9 +9,20 @@ Public Class DealAndBidTests
                 For I As Short = 1 To 48
                     Cards(I).CardPlayed = True
                 Next
+                Dim NewGame As Timer = Nothing
+                Dim PressedNewGame As Boolean = False
                 PlayUntilStopped(AddressOf Game.Table.DealTheCards,
                     Function()
                         If Not Game.Table.BidBox.Visible Then Return False
+                        ' F2 (New Game) while South is asked to bid deals no second hand inside this one.
+                        If NewGame Is Nothing Then NewGame = Acting(
+                            Function()
+                                Dim F2 As Windows.Forms.Message = Windows.Forms.Message.Create(Game.Table.Handle, &H100, New IntPtr(Keys.F2), IntPtr.Zero)
+                                PressedNewGame = True
+                                Game.Table.PreProcessMessage(F2)
+                                Return True
+                            End Function)
+                        If Not PressedNewGame Then Return False
                         For Each Seat As CardWhere In {CardWhere.HandS, CardWhere.HandW, CardWhere.HandN, CardWhere.HandE}
                             Assert.Equal(12, Cards.Count(Function(C) C.Position = Seat))
                         Next
