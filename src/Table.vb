@@ -1501,9 +1501,8 @@ Public Class Table
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
 
-        ' Close raises FormClosing, so the player is still asked to confirm leaving.
+        ' Close raises FormClosing, so the player is asked once to confirm leaving.
         Close()
-        Application.Exit()
     End Sub
     ''' <summary>
     ''' Scores one hand from the bidding team's side. On a made bid both teams add the tricks they
@@ -1557,7 +1556,6 @@ Public Class Table
                         Exit Sub
                     Else
                         Close()
-                        Application.Exit()
                     End If
                 End If
                 ' Without a finished game the next hand is dealt with the same scores and the
@@ -1586,7 +1584,6 @@ Public Class Table
                         Exit Sub
                     Else
                         Close()
-                        Application.Exit()
                     End If
                 End If
                 DealTheCards()
@@ -1620,7 +1617,6 @@ Public Class Table
                         Exit Sub
                     Else
                         Close()
-                        Application.Exit()
                     End If
                 End If
                 DealTheCards()
@@ -1645,7 +1641,6 @@ Public Class Table
                         Exit Sub
                     Else
                         Close()
-                        Application.Exit()
                     End If
                 End If
                 DealTheCards()
