@@ -1372,7 +1372,7 @@ Public Class Table
             ' when none is set.
             BidSuit(1) = Suits.NoSuit
         End If
-        LblPTricks.Text = "Tricks " + PlayerBids(1).ToString
+        LblPBid.Text = "Bid " + PlayerBids(1).ToString
         PlayerHasBid = True
         RBTricks1.Checked = False
         RBTricks2.Checked = False
