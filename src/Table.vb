@@ -12,6 +12,7 @@ Public Class Table
           New Point(Me.Width, 23), Color.DarkGreen, _
           Color.MediumSpringGreen)
         gr.FillRectangle(LGB, Me.ClientRectangle)
+        LGB.Dispose()
     End Sub
 
 
