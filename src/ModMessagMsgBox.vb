@@ -17,11 +17,13 @@ Module ModMessagMsgBox
 
             ' select picturebox
             If Micon = 1 Then
-                ' Any other Micon value keeps the image from the previous call, because the form's
-                ' default instance keeps its state.
+                ' Any other Micon value shows no image; the form's default instance would otherwise
+                ' keep the previous call's.
                 BidEuchreII.FrmMessageBox.PictureBox1.Image = My.Resources.MSGBInfo
             ElseIf Micon = 2 Then
                 BidEuchreII.FrmMessageBox.PictureBox1.Image = My.Resources.MsgboxQuestion
+            Else
+                BidEuchreII.FrmMessageBox.PictureBox1.Image = Nothing
             End If
 
             'Show ok or cancel buttons 
