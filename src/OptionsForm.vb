@@ -37,7 +37,6 @@ Public Class OptionsForm
             My.Settings.AnimOn = False
         End If
         My.Settings.Save()
-        My.Settings.Upgrade()
         Me.Close()
     End Sub
 
