@@ -10,7 +10,7 @@ Module ModMessagMsgBox
         With FrmMessageBox
 
             .RTBMessage.Text = Mtxt
-            BidEuchreII.FrmMessageBox.LblTitle.Text = "   " & Mtitle
+            .LblTitle.Text = "   " & Mtitle
             .BtnOne.Text = Mbut0
             .BtnTwo.Text = Mbut1
             .BtnThree.Text = Mbut2
@@ -19,11 +19,11 @@ Module ModMessagMsgBox
             If Micon = 1 Then
                 ' Any other Micon value shows no image; the form's default instance would otherwise
                 ' keep the previous call's.
-                BidEuchreII.FrmMessageBox.PictureBox1.Image = My.Resources.MSGBInfo
+                .PictureBox1.Image = My.Resources.MSGBInfo
             ElseIf Micon = 2 Then
-                BidEuchreII.FrmMessageBox.PictureBox1.Image = My.Resources.MsgboxQuestion
+                .PictureBox1.Image = My.Resources.MsgboxQuestion
             Else
-                BidEuchreII.FrmMessageBox.PictureBox1.Image = Nothing
+                .PictureBox1.Image = Nothing
             End If
 
             'Show ok or cancel buttons 
