@@ -7,10 +7,10 @@ Public Class OptionsForm
         My.Settings.EastName = EastNameTxtBox.Text
         My.Settings.Save()
         'We need to change all of the player details on the table...
-        Table.LblEName.Text = CStr(My.Settings.EastName)
-        Table.LblName.Text = CStr(My.Settings.PartnerName)
-        Table.lblWname.Text = CStr(My.Settings.WestName)
-        Table.LblSname.Text = CStr(My.Settings.PlayersName)
+        Table.LblEName.Text = My.Settings.EastName
+        Table.LblName.Text = My.Settings.PartnerName
+        Table.lblWname.Text = My.Settings.WestName
+        Table.LblSname.Text = My.Settings.PlayersName
         'Now the target score...
         If Not IsNumeric(TargetScoreTxt.Text) OrElse TargetScoreTxt.Text < 10 OrElse TargetScoreTxt.Text > 100 Then
             ' A rejected score leaves here with the names already saved and shown on the table,
@@ -47,10 +47,10 @@ Public Class OptionsForm
     End Sub
 
     Private Sub OptionsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        PlayerNameTxtBox.Text = CStr(My.Settings.PlayersName)
-        PartnerNameTxtBox.Text = CStr(My.Settings.PartnerName)
-        WestNameTxtBox.Text = CStr(My.Settings.WestName)
-        EastNameTxtBox.Text = CStr(My.Settings.EastName)
+        PlayerNameTxtBox.Text = My.Settings.PlayersName
+        PartnerNameTxtBox.Text = My.Settings.PartnerName
+        WestNameTxtBox.Text = My.Settings.WestName
+        EastNameTxtBox.Text = My.Settings.EastName
         TargetScoreTxt.Text = CStr(My.Settings.TargetScore)
         If My.Settings.AnimOn = True Then
             RBAniOn.Checked = True
