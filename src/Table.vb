@@ -69,7 +69,6 @@ Public Class Table
     Public Sub SortHandSClubsTrumps()
         'Sort main players hand from lowest to highest, with Right suits to Trumps aswell as OneEyes
         Dim SortIndex As Short
-        Dim Temp As Short
         Dim I As Short
         Dim J As Short
         Dim K As Short
@@ -82,16 +81,14 @@ Public Class Table
 
         For I = 1 To 48
 
-            Temp = I
-
             If Cards(I).Position = CardWhere.HandS Then
                 If Cards(I).TheSuit = Suits.Diamonds Then
 
-                    TheCards(Temp).Location = New Point(SortIndex, 562)
-                    TheCards(Temp).Image = Cards(Temp).CardImage
-                    TheCards(Temp).BringToFront()
-                    TheCards(Temp).Visible = True
-                    TheCards(Temp).Update()
+                    TheCards(I).Location = New Point(SortIndex, 562)
+                    TheCards(I).Image = Cards(I).CardImage
+                    TheCards(I).BringToFront()
+                    TheCards(I).Visible = True
+                    TheCards(I).Update()
 
                     SortIndex = SortIndex + 40
                 End If
@@ -173,7 +170,6 @@ Public Class Table
     Public Sub SortHandSDiamondsTrumps()
         'Sort main players hand from lowest to highest, with Right suits to Trumps aswell as OneEyes
         Dim SortIndex As Short
-        Dim Temp As Short
         Dim I As Short
         Dim J As Short
         Dim K As Short
@@ -184,16 +180,14 @@ Public Class Table
 
         For I = 1 To 48
 
-            Temp = I
-
             If Cards(I).Position = CardWhere.HandS Then
                 If Cards(I).TheSuit = Suits.Diamonds Then
                     If Cards(I).Rank <> Ranks.Jack Then
-                        TheCards(Temp).Location = New Point(SortIndex, 562)
-                        TheCards(Temp).Image = Cards(Temp).CardImage
-                        TheCards(Temp).BringToFront()
-                        TheCards(Temp).Visible = True
-                        TheCards(Temp).Update()
+                        TheCards(I).Location = New Point(SortIndex, 562)
+                        TheCards(I).Image = Cards(I).CardImage
+                        TheCards(I).BringToFront()
+                        TheCards(I).Visible = True
+                        TheCards(I).Update()
 
                         SortIndex = SortIndex + 40
                     End If
@@ -273,7 +267,6 @@ Public Class Table
     Public Sub SortHandSSpadesTrumps()
         'Sort main players hand from lowest to highest, with Right suits to Trumps aswell as OneEyes
         Dim SortIndex As Short
-        Dim Temp As Short
         Dim I As Short
         Dim J As Short
         Dim K As Short
@@ -284,16 +277,14 @@ Public Class Table
 
         For I = 1 To 48
 
-            Temp = I
-
             If Cards(I).Position = CardWhere.HandS Then
                 If Cards(I).TheSuit = Suits.Diamonds Then
 
-                    TheCards(Temp).Location = New Point(SortIndex, 562)
-                    TheCards(Temp).Image = Cards(Temp).CardImage
-                    TheCards(Temp).BringToFront()
-                    TheCards(Temp).Visible = True
-                    TheCards(Temp).Update()
+                    TheCards(I).Location = New Point(SortIndex, 562)
+                    TheCards(I).Image = Cards(I).CardImage
+                    TheCards(I).BringToFront()
+                    TheCards(I).Visible = True
+                    TheCards(I).Update()
 
                     SortIndex = SortIndex + 40
                 End If
@@ -373,7 +364,6 @@ Public Class Table
     Public Sub SortHandSHeartsTrumps()
         'Sort main players hand from lowest to highest, with Right suits to Trumps aswell as OneEyes
         Dim SortIndex As Short
-        Dim Temp As Short
         Dim I As Short
         Dim J As Short
         Dim K As Short
@@ -384,16 +374,14 @@ Public Class Table
 
         For I = 1 To 48
 
-            Temp = I
-
             If Cards(I).Position = CardWhere.HandS Then
                 If Cards(I).TheSuit = Suits.Diamonds Then
 
-                    TheCards(Temp).Location = New Point(SortIndex, 562)
-                    TheCards(Temp).Image = Cards(Temp).CardImage
-                    TheCards(Temp).BringToFront()
-                    TheCards(Temp).Visible = True
-                    TheCards(Temp).Update()
+                    TheCards(I).Location = New Point(SortIndex, 562)
+                    TheCards(I).Image = Cards(I).CardImage
+                    TheCards(I).BringToFront()
+                    TheCards(I).Visible = True
+                    TheCards(I).Update()
 
                     SortIndex = SortIndex + 40
                 End If
