@@ -489,10 +489,10 @@ Module ModActualPlay
 
         '' trumps
 
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             ' Only the pass where ThisSuit equals Trumps calls the check, and StartCard is not
             ' above 0 on entry because every earlier hit exited, so this loop tries just the trump
-            ' ace. Counting 1 to 4 against Trumps relies on the four suits having those values.
+            ' ace.
             If ThisSuit = Trumps Then
                 StartCard = CheckPlayAceTrumps(Who, ThisSuit)
             End If
@@ -504,7 +504,7 @@ Module ModActualPlay
             End If
         Next
 
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If ThisSuit = Trumps Then
                 StartCard = CheckPlayKingTrumps(Who, ThisSuit)
             End If
@@ -516,7 +516,7 @@ Module ModActualPlay
             End If
         Next
 
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If ThisSuit = Trumps Then
                 StartCard = CheckPlayQueenTrumps(Who, ThisSuit)
             End If
@@ -528,7 +528,7 @@ Module ModActualPlay
             End If
         Next
 
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If ThisSuit = Trumps Then
                 StartCard = CheckPlayTenTrumps(Who, ThisSuit)
             End If
@@ -541,7 +541,7 @@ Module ModActualPlay
         Next
 
         ' 4 Aces
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If Not ThisSuit = Trumps Then
                 StartCard = CanPlayAcesNT(Who, ThisSuit)
             End If
@@ -554,7 +554,7 @@ Module ModActualPlay
         Next
 
         ' 4 kings
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If Not ThisSuit = Trumps Then
                 StartCard = CanPlayKingNT(Who, ThisSuit)
                 If StartCard > 0 Then
@@ -568,7 +568,7 @@ Module ModActualPlay
         Next
 
         ' 4 queens
-        For ThisSuit As Byte = 1 To 4
+        For ThisSuit As Suits = Suits.Diamonds To Suits.Spades
             If Not ThisSuit = Trumps Then
                 StartCard = CanPlayQueenNT(Who, ThisSuit)
                 If StartCard > 0 Then
