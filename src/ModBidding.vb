@@ -20,7 +20,7 @@ Module ModBidding
                     Application.DoEvents()
                 Loop
                 ' Make Bid has already shown a pass.
-                If PlayerBids(1) > 0 Then ShowBid(Bidder)
+                If PlayerBids(Players.South) > 0 Then ShowBid(Bidder)
             Else
                 ComputerBid(Bidder)
                 ShowBid(Bidder)

@@ -610,12 +610,10 @@ Public Class Table
         ThirdCard = 0
         FourthCard = 0
 
-        ' Indices 1 to 4 are South, West, North, East, matching the trick counters in
-        ' ShowTheTricks.
-        For I As Byte = 1 To 4
+        For I As Players = Players.South To Players.East
             PlayerBids(I) = 0
             Tricks(I) = 0
-            BidSuit(I) = CType(0, Suits)
+            BidSuit(I) = Suits.NoSuit
         Next
 
         LblPBid.Text = "Bid"
@@ -895,43 +893,43 @@ Public Class Table
             Case Players.West
                 'The players west and partner win the hand trick and score 1 point towards the round
                 UpdateStatus(My.Settings.WestName + " won that trick - see scores to right", 1)
-                Tricks(2) += 1 'left opponent got the trick.
+                Tricks(Players.West) += 1 'left opponent got the trick.
                 WTeamTricks += 1 'if not parnered by same player this is her partner
                 LblWTeamTricks.Text = " Tricks: " + WTeamTricks.ToString
 
-                LblWTricks.Text = "Tricks: " + Tricks(2).ToString
+                LblWTricks.Text = "Tricks: " + Tricks(Players.West).ToString
 
                 PlayerLeading = Players.West
 
             Case Players.East
                 'The players east and partner win the hand trick and score 1 point towards the round
                 UpdateStatus(My.Settings.EastName + " won that trick - see scores to right", 1)
-                Tricks(4) += 1 'right opponent got the trick.
+                Tricks(Players.East) += 1 'right opponent got the trick.
                 WTeamTricks += 1 'if not parnered by same player this is her partner
                 LblWTeamTricks.Text = " Tricks: " + WTeamTricks.ToString
 
-                LblETricks.Text = "Tricks: " + Tricks(4).ToString
+                LblETricks.Text = "Tricks: " + Tricks(Players.East).ToString
 
                 PlayerLeading = Players.East
             Case Players.South
                 'The players south and partner win the hand trick and score 1 point towards the round
                 UpdateStatus(My.Settings.PlayersName + " won that trick - see scores to right", 1)
-                Tricks(1) += 1 'lplayer got the trick.
+                Tricks(Players.South) += 1 'lplayer got the trick.
                 PTeamTricks += 1 'if not parnered by same player this is her partner
                 LblYourTeamTricks.Text = " Tricks: " + PTeamTricks.ToString
 
-                LblPTricks.Text = "Tricks: " + Tricks(1).ToString
+                LblPTricks.Text = "Tricks: " + Tricks(Players.South).ToString
 
                 PlayerLeading = Players.South
 
             Case Players.North
                 'The players south and partner win the hand trick and score 1 point towards the round
                 UpdateStatus(My.Settings.PartnerName + " won that trick - see scores to right", 1)
-                Tricks(3) += 1 'lplayer got the trick.
+                Tricks(Players.North) += 1 'lplayer got the trick.
                 PTeamTricks += 1 'if not parnered by same player this is her partner
                 LblYourTeamTricks.Text = " Tricks: " + PTeamTricks.ToString
 
-                LblNTricks.Text = "Tricks: " + Tricks(3).ToString
+                LblNTricks.Text = "Tricks: " + Tricks(Players.North).ToString
 
                 PlayerLeading = Players.North
 
@@ -1218,7 +1216,7 @@ Public Class Table
 
         If RBIpass.Checked = True Then
             ' 0 marks a pass in PlayerBids.
-            PlayerBids(1) = 0
+            PlayerBids(Players.South) = 0
             PlayerHasBid = True
 
             LblPBid.Text = My.Settings.PlayersName + "PASS"
@@ -1250,23 +1248,23 @@ Public Class Table
         ' Not False is -1 in Visual Basic, so 7 And Not RBIpass.Checked is 7 And -1, which is 7.
         ' The pass branch has already exited above, so each of these lines stores the chosen trick
         ' count unchanged.
-        If RBTricks1.Checked = True Then PlayerBids(1) = CShort(1 And Not RBIpass.Checked)
-        If RBTricks2.Checked = True Then PlayerBids(1) = CShort(2 And Not RBIpass.Checked)
-        If RBTricks3.Checked = True Then PlayerBids(1) = CShort(3 And Not RBIpass.Checked)
-        If RBTricks4.Checked = True Then PlayerBids(1) = CShort(4 And Not RBIpass.Checked)
-        If RBTricks5.Checked = True Then PlayerBids(1) = CShort(5 And Not RBIpass.Checked)
-        If RBTricks6.Checked = True Then PlayerBids(1) = CShort(6 And Not RBIpass.Checked)
-        If RBTricks7.Checked = True Then PlayerBids(1) = CShort(7 And Not RBIpass.Checked)
-        If RBTricks8.Checked = True Then PlayerBids(1) = CShort(8 And Not RBIpass.Checked)
-        If RBTricks9.Checked = True Then PlayerBids(1) = CShort(9 And Not RBIpass.Checked)
-        If RBTricks10.Checked = True Then PlayerBids(1) = CShort(10 And Not RBIpass.Checked)
-        If RBTricks11.Checked = True Then PlayerBids(1) = CShort(11 And Not RBIpass.Checked)
-        If RBTricks12.Checked = True Then PlayerBids(1) = CShort(12 And Not RBIpass.Checked)
+        If RBTricks1.Checked = True Then PlayerBids(Players.South) = CShort(1 And Not RBIpass.Checked)
+        If RBTricks2.Checked = True Then PlayerBids(Players.South) = CShort(2 And Not RBIpass.Checked)
+        If RBTricks3.Checked = True Then PlayerBids(Players.South) = CShort(3 And Not RBIpass.Checked)
+        If RBTricks4.Checked = True Then PlayerBids(Players.South) = CShort(4 And Not RBIpass.Checked)
+        If RBTricks5.Checked = True Then PlayerBids(Players.South) = CShort(5 And Not RBIpass.Checked)
+        If RBTricks6.Checked = True Then PlayerBids(Players.South) = CShort(6 And Not RBIpass.Checked)
+        If RBTricks7.Checked = True Then PlayerBids(Players.South) = CShort(7 And Not RBIpass.Checked)
+        If RBTricks8.Checked = True Then PlayerBids(Players.South) = CShort(8 And Not RBIpass.Checked)
+        If RBTricks9.Checked = True Then PlayerBids(Players.South) = CShort(9 And Not RBIpass.Checked)
+        If RBTricks10.Checked = True Then PlayerBids(Players.South) = CShort(10 And Not RBIpass.Checked)
+        If RBTricks11.Checked = True Then PlayerBids(Players.South) = CShort(11 And Not RBIpass.Checked)
+        If RBTricks12.Checked = True Then PlayerBids(Players.South) = CShort(12 And Not RBIpass.Checked)
 
-        If PlayerBids(1) > 0 Then
+        If PlayerBids(Players.South) > 0 Then
             ' A bid must be strictly higher than every other player's bid. An equal bid is
             ' rejected, so a 7 against an existing 7 fails.
-            If PlayerBids(2) >= PlayerBids(1) Or PlayerBids(4) >= PlayerBids(1) Or PlayerBids(3) >= PlayerBids(1) Then
+            If PlayerBids(Players.West) >= PlayerBids(Players.South) Or PlayerBids(Players.East) >= PlayerBids(Players.South) Or PlayerBids(Players.North) >= PlayerBids(Players.South) Then
                 Result = MBox(My.Settings.PlayersName + " there is already a higher or equal bid, please try again or Pass", "Right", "", "", 1, "Try Again")
                 PlayerHasBid = False
                 RBTricks1.Checked = False
@@ -1287,7 +1285,7 @@ Public Class Table
         End If
 
         ' A trick count without a suit or No Trumps is rejected.
-        If PlayerBids(1) > 0 Then
+        If PlayerBids(Players.South) > 0 Then
             If RBDiamonds.Checked = False And _
                RBHearts.Checked = False And _
                RBClubs.Checked = False And _
@@ -1314,7 +1312,7 @@ Public Class Table
         End If
 
         ' A suit without a trick count is rejected.
-        If PlayerBids(1) = 0 Then
+        If PlayerBids(Players.South) = 0 Then
             If RBDiamonds.Checked = True Or _
                RBHearts.Checked = True Or _
                RBClubs.Checked = True Or _
@@ -1336,7 +1334,7 @@ Public Class Table
 
         ' RBIpass is always unchecked here because a pass exits above, so this catches a click
         ' with nothing chosen.
-        If PlayerBids(1) = 0 And RBIpass.Checked = False Then
+        If PlayerBids(Players.South) = 0 And RBIpass.Checked = False Then
             PlayerHasBid = False
             Result = MBox(My.Settings.PlayersName + " you must bid to make some tricks or click on Pass", _
                           "Right", "", "", 1, "Try Again")
@@ -1344,24 +1342,24 @@ Public Class Table
         End If
 
         If RBDiamonds.Checked = True Then
-            BidSuit(1) = Suits.Diamonds
+            BidSuit(Players.South) = Suits.Diamonds
             RBIpass.Checked = False
         ElseIf RBClubs.Checked = True Then
             RBIpass.Checked = False
-            BidSuit(1) = Suits.Clubs
+            BidSuit(Players.South) = Suits.Clubs
         ElseIf RBHearts.Checked = True Then
             RBIpass.Checked = False
-            BidSuit(1) = Suits.Hearts
+            BidSuit(Players.South) = Suits.Hearts
         ElseIf RBSpades.Checked = True Then
             RBIpass.Checked = False
-            BidSuit(1) = Suits.Spades
+            BidSuit(Players.South) = Suits.Spades
         ElseIf RBNoTrumps.Checked = True Then
             RBIpass.Checked = False
             ' No Trumps is stored as Suits.NoSuit, the same value ClearGameStillOn gives Trumps
             ' when none is set.
-            BidSuit(1) = Suits.NoSuit
+            BidSuit(Players.South) = Suits.NoSuit
         End If
-        LblPBid.Text = "Bid " + PlayerBids(1).ToString
+        LblPBid.Text = "Bid " + PlayerBids(Players.South).ToString
         PlayerHasBid = True
         RBTricks1.Checked = False
         RBTricks2.Checked = False
@@ -1512,8 +1510,8 @@ Public Class Table
         Pt = 0
 
         If TeamBidW > 0 Then
-            Ot = CShort(Tricks(2) + Tricks(4))
-            Pt = CShort(Tricks(3) + Tricks(1))
+            Ot = Tricks(Players.West) + Tricks(Players.East)
+            Pt = Tricks(Players.North) + Tricks(Players.South)
 
             'Opposing team won their bid and receives a point for it
             If Ot >= TeamBidW Then
@@ -1553,12 +1551,12 @@ Public Class Table
             Else
                 'Your opponents did not achieve their bid
                 'the bid is deducted from their score 
-                WTeamScores -= CShort(TeamBidW)
+                WTeamScores -= TeamBidW
                 'new game score also must be dispalayed for record keeping
                 LblWTeamScore.Text = "Score: " + WTeamScores.ToString
                 ' PTeamTricks counts the same South and North tricks as Pt, both built up in
                 ' ShowTheTricks.
-                PTeamScores += CShort(PTeamTricks)
+                PTeamScores += PTeamTricks
                 LblYourTeamScore.Text = "Score: " + PTeamScores.ToString
                 Result = MBox("Your opponents did not make their bid and lose points " + TeamBidW.ToString + _
                               " but your team receive points " + Pt.ToString + ".", "Right", "", "", 1, "They lost the bid")
@@ -1581,8 +1579,8 @@ Public Class Table
 
         ' Same scoring as above with the two teams swapped.
         If TeambidP > 0 Then
-            Ot = CShort(Tricks(2) + Tricks(4))
-            Pt = CShort(Tricks(3) + Tricks(1))
+            Ot = Tricks(Players.West) + Tricks(Players.East)
+            Pt = Tricks(Players.North) + Tricks(Players.South)
             'Your team won their bid and receives a point for it
             If Pt >= TeambidP Then
                 'new game score also must be dispalayed for record keeping
@@ -1612,7 +1610,7 @@ Public Class Table
             Else
                 'Your team did not achieve their bid
                 'the bid is deducted from your score 
-                PTeamScores -= CShort(TeambidP)
+                PTeamScores -= TeambidP
                 LblYourTeamScore.Text = "Score: " + PTeamScores.ToString
                 WTeamScores += Ot
                 LblWTeamScore.Text = "Score: " + WTeamScores.ToString

@@ -62,10 +62,10 @@ Public Class PlayTests
                 Dim Highest = PlayATrick(CardOf(Ranks.Ace, Suits.Spades), CardOf(Ranks.Nine, Suits.Hearts), CardOf(Ranks.Jack, Suits.Diamonds), CardOf(Ranks.Jack, Suits.Hearts))
                 Assert.Equal({Players.West, Players.North, Players.East, Players.South}, Highest)
 
-                Tricks(1) = 0
+                Tricks(Players.South) = 0
                 PTeamTricks = 0
                 TableStep("ShowTheTricks")
-                Assert.Equal(1, Tricks(1))
+                Assert.Equal(1, Tricks(Players.South))
                 Assert.Equal(1, PTeamTricks)
                 Assert.Equal(Players.South, PlayerLeading)
             End Sub)
@@ -203,7 +203,7 @@ Public Class PlayTests
                     TeambidP = HandPlayed(0)
                     TeamBidW = HandPlayed(1)
                     Array.Copy(HandPlayed, 2, Tricks, 1, 4)
-                    PTeamTricks = Tricks(1) + Tricks(3)
+                    PTeamTricks = Tricks(Players.South) + Tricks(Players.North)
                     PTeamScores = 0
                     WTeamScores = 0
                     Dim Messages = ScoreTheHand()
