@@ -22,7 +22,7 @@ Public Class Table
     ''' </summary>
     Private Sub Table_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'If game not fully played quit
-        Select Case (MessageBox.Show((My.Settings.PlayersName + " are you sure you want to leave the game?"), "Bid Euchre", MessageBoxButtons.YesNo, MessageBoxIcon.Question))
+        Select Case MessageBox.Show(My.Settings.PlayersName + " are you sure you want to leave the game?", "Bid Euchre", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
             Case Windows.Forms.DialogResult.Yes
                 ' End stops the process at once, without returning to the message loop.
                 End
