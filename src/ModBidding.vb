@@ -15,7 +15,7 @@ Module ModBidding
                 PlayerHasBid = False
                 Table.BidBox.Visible = True
                 Table.BidBox.BringToFront()
-                ' Make Bid (Button2_Click) stores South's bid and sets PlayerHasBid.
+                ' Make Bid (BtnMakeBid_Click) stores South's bid and sets PlayerHasBid.
                 Do Until PlayerHasBid = True
                     Application.DoEvents()
                 Loop

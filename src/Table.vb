@@ -1204,7 +1204,7 @@ Public Class Table
     ''' required, and the count must beat every other bid. Each rejection clears the relevant
     ''' buttons and leaves PlayerHasBid False so South can try again.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub BtnMakeBid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                             Handles BtnMakeBid.Click
 
         '4 players two teams' bidding 
